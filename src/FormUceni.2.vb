@@ -1,0 +1,4 @@
+Partial Public Class FormUceni
+    Inherits System.Windows.Forms.Form
+
+End Class
