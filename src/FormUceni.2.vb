@@ -1,4 +1,0 @@
-Partial Public Class FormUceni
-    Inherits System.Windows.Forms.Form
-
-End Class
