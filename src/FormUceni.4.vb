@@ -445,6 +445,200 @@ Partial Public Class FormUceni
         ButtonVpred.SizeMode = PictureBoxSizeMode.StretchImage
         ButtonVpred.Image = ImageListVpred.Images(1)
     End Sub
+    Private Sub ButtonKonec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKonec.Click
+        ' FormUceni_FormClosed ends the program.
+        Me.Close()
+    End Sub
+
+    Private Sub ButtonSlovnik_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSlovnik.Click
+        Dim formSlovnik1 As New FormSlovnik
+        formSlovnik1.Show()
+    End Sub
+
+    Private Sub ButtonHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.Click
+        Dim hlpContextID As Integer = 20
+        Process.Start("winhlp32.exe", " -i  " & hlpContextID & " " & appPath & "\help.hlp")
+    End Sub
+
+    Private Sub ButtonHelp_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.MouseEnter
+        ButtonHelp.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonHelp.Image = ImageListHelp.Images(1)
+    End Sub
+    Private Sub ButtonHelp_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.MouseLeave
+        ButtonHelp.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonHelp.Image = ImageListHelp.Images(0)
+    End Sub
+    Private Sub ButtonHelp_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonHelp.MouseDown
+        ButtonHelp.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonHelp.Image = ImageListHelp.Images(2)
+    End Sub
+
+    Private Sub ButtonKonec_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKonec.MouseEnter
+        ButtonKonec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonKonec.Image = ImageListKonec.Images(1)
+    End Sub
+    Private Sub ButtonKonec_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKonec.MouseLeave
+        ButtonKonec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonKonec.Image = ImageListKonec.Images(0)
+    End Sub
+    Private Sub ButtonKonec_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonKonec.MouseDown
+        ButtonKonec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonKonec.Image = ImageListKonec.Images(2)
+    End Sub
+
+    Private Sub ButtonMenu_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenu.MouseEnter
+        ButtonMenu.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonMenu.Image = ImageListMenu.Images(1)
+    End Sub
+    Private Sub ButtonMenu_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenu.MouseLeave
+        ButtonMenu.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonMenu.Image = ImageListMenu.Images(0)
+    End Sub
+    Private Sub ButtonMenu_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonMenu.MouseDown
+        ButtonMenu.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonMenu.Image = ImageListMenu.Images(2)
+    End Sub
+
+    Private Sub ButtonPosledni_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPosledni.MouseEnter
+        ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPosledni.Image = ImageListPrvni.Images(1)
+    End Sub
+    Private Sub ButtonPosledni_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPosledni.MouseLeave
+        ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPosledni.Image = ImageListPrvni.Images(0)
+    End Sub
+    Private Sub ButtonPosledni_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonPosledni.MouseDown
+        ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPosledni.Image = ImageListPrvni.Images(2)
+    End Sub
+
+    Private Sub ButtonPrehrat_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrehrat.MouseEnter
+        ButtonPrehrat.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPrehrat.Image = ImageListPrehrat.Images(1)
+    End Sub
+    Private Sub ButtonPrehrat_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrehrat.MouseLeave
+        ButtonPrehrat.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPrehrat.Image = ImageListPrehrat.Images(0)
+    End Sub
+    Private Sub ButtonPrehrat_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonPrehrat.MouseDown
+        ButtonPrehrat.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonPrehrat.Image = ImageListPrehrat.Images(2)
+    End Sub
+
+    Private Sub ButtonRec_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRec.MouseEnter
+        ' While recording the button keeps its recording image.
+        If nahravaZvukUzivatel Then Exit Sub
+        ButtonRec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRec.Image = ImageListRec.Images(1)
+    End Sub
+    Private Sub ButtonRec_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRec.MouseLeave
+        ' While recording the button keeps its recording image.
+        If nahravaZvukUzivatel Then Exit Sub
+        ButtonRec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRec.Image = ImageListRec.Images(0)
+    End Sub
+    Private Sub ButtonRec_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonRec.MouseDown
+        ' While recording the button keeps its recording image.
+        If nahravaZvukUzivatel Then Exit Sub
+        ButtonRec.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRec.Image = ImageListRec.Images(2)
+    End Sub
+
+    Private Sub ButtonRecPlay_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecPlay.MouseEnter
+        ButtonRecPlay.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRecPlay.Image = ImageListPlayRec.Images(1)
+    End Sub
+    Private Sub ButtonRecPlay_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRecPlay.MouseLeave
+        ButtonRecPlay.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRecPlay.Image = ImageListPlayRec.Images(0)
+    End Sub
+    Private Sub ButtonRecPlay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonRecPlay.MouseDown
+        ButtonRecPlay.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonRecPlay.Image = ImageListPlayRec.Images(2)
+    End Sub
+
+    Private Sub ButtonSlovnik_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSlovnik.MouseEnter
+        ButtonSlovnik.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSlovnik.Image = ImageListSlovnik.Images(1)
+    End Sub
+    Private Sub ButtonSlovnik_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSlovnik.MouseLeave
+        ButtonSlovnik.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSlovnik.Image = ImageListSlovnik.Images(0)
+    End Sub
+    Private Sub ButtonSlovnik_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSlovnik.MouseDown
+        ButtonSlovnik.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSlovnik.Image = ImageListSlovnik.Images(2)
+    End Sub
+
+    Private Sub ButtonSpustit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpustit.MouseEnter
+        ButtonSpustit.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSpustit.Image = ImageListSpust.Images(1)
+    End Sub
+    Private Sub ButtonSpustit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpustit.MouseLeave
+        ButtonSpustit.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSpustit.Image = ImageListSpust.Images(0)
+    End Sub
+    Private Sub ButtonSpustit_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSpustit.MouseDown
+        ButtonSpustit.SizeMode = PictureBoxSizeMode.StretchImage
+        ButtonSpustit.Image = ImageListSpust.Images(2)
+    End Sub
+
+    ''' <summary>
+    ''' The eye, speaker and repeat lists hold the image of each state followed by its hover image.
+    ''' </summary>
+    Private Sub CheckBoxOtazkaText_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaText.MouseEnter
+        CheckBoxOtazkaText.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOtazkaText.Image = ImageListOko.Images(If(vypnoutOtazkuText, 2, 0) + 1)
+    End Sub
+    Private Sub CheckBoxOtazkaText_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaText.MouseLeave
+        CheckBoxOtazkaText.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOtazkaText.Image = ImageListOko.Images(If(vypnoutOtazkuText, 2, 0))
+    End Sub
+
+    Private Sub CheckBoxOdpovedText_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedText.MouseEnter
+        CheckBoxOdpovedText.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOdpovedText.Image = ImageListOko.Images(If(vypnoutOdpovedText, 2, 0) + 1)
+    End Sub
+    Private Sub CheckBoxOdpovedText_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedText.MouseLeave
+        CheckBoxOdpovedText.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOdpovedText.Image = ImageListOko.Images(If(vypnoutOdpovedText, 2, 0))
+    End Sub
+
+    Private Sub CheckBoxOtazkaZvuk_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaZvuk.MouseEnter
+        CheckBoxOtazkaZvuk.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOtazkaZvuk.Image = ImageListTlampac.Images(If(vypnoutOtazku, 0, 2) + 1)
+    End Sub
+    Private Sub CheckBoxOtazkaZvuk_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaZvuk.MouseLeave
+        CheckBoxOtazkaZvuk.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOtazkaZvuk.Image = ImageListTlampac.Images(If(vypnoutOtazku, 0, 2))
+    End Sub
+
+    Private Sub CheckBoxOdpovedZvuk_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedZvuk.MouseEnter
+        CheckBoxOdpovedZvuk.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOdpovedZvuk.Image = ImageListTlampac.Images(If(vypnoutOdpoved, 0, 2) + 1)
+    End Sub
+    Private Sub CheckBoxOdpovedZvuk_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedZvuk.MouseLeave
+        CheckBoxOdpovedZvuk.SizeMode = PictureBoxSizeMode.StretchImage
+        CheckBoxOdpovedZvuk.Image = ImageListTlampac.Images(If(vypnoutOdpoved, 0, 2))
+    End Sub
+
+    Private Sub ComboBoxOtazka_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOtazka.MouseEnter
+        ComboBoxOtazka.SizeMode = PictureBoxSizeMode.StretchImage
+        ComboBoxOtazka.Image = ImageListOpakovat.Images((kolikOtazku - 1) * 2 + 1)
+    End Sub
+    Private Sub ComboBoxOtazka_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOtazka.MouseLeave
+        ComboBoxOtazka.SizeMode = PictureBoxSizeMode.StretchImage
+        ComboBoxOtazka.Image = ImageListOpakovat.Images((kolikOtazku - 1) * 2)
+    End Sub
+
+    Private Sub ComboBoxOdpoved_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOdpoved.MouseEnter
+        ComboBoxOdpoved.SizeMode = PictureBoxSizeMode.StretchImage
+        ComboBoxOdpoved.Image = ImageListOpakovat.Images((kolikOdpoved - 1) * 2 + 1)
+    End Sub
+    Private Sub ComboBoxOdpoved_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOdpoved.MouseLeave
+        ComboBoxOdpoved.SizeMode = PictureBoxSizeMode.StretchImage
+        ComboBoxOdpoved.Image = ImageListOpakovat.Images((kolikOdpoved - 1) * 2)
+    End Sub
 #End Region
 
 End Class
