@@ -364,7 +364,7 @@ Partial Public Class FormUceni
         If Not (nahravaZvukUzivatel) Then
             nahravaZvukUzivatel = True
             Dim command As String
-            Dim retor As String = Nothing
+            Dim retor As String = Space(1024)
             Dim retorLong As Long
 
             ButtonRec.SizeMode = PictureBoxSizeMode.StretchImage
