@@ -38,7 +38,7 @@ Partial Public Class FormUceni
         ' Positions in nahodnaRadaZaznamu are 1-based and hold 1-based row numbers, hence the "-
         ' 1" when reading the DataTable.
         aktualniZaznam = 1
-        videlZaznam.Add(aktualniZaznam)
+        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
         ' CInt(True) is -1 and CInt(False) is 0 in VB. ukazPomalu relies on -1 to mean
         ' English-to-Czech.
         ukazPomalu(SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ang"), SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ces"), CInt(poradiJazyk))
@@ -565,13 +565,13 @@ Partial Public Class FormUceni
         reklOdpoved = 0
         TimerPorad.Stop() 'timer pro odpocitavani casu
         aktualniZaznam += 1
-        'uloz do kolekce navstivenych slov
-        videlZaznam.Add(aktualniZaznam)
         ' Past the last word, the position stays on the last word and the end label is shown.
         If aktualniZaznam > pocetZaznamu Then
             aktualniZaznam = pocetZaznamu
             LabelKonec.Visible = True
         End If
+        'uloz do kolekce navstivenych slov
+        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
 
         ukazPomalu(SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ang"), SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ces"), CInt(poradiJazyk))
 
@@ -594,10 +594,10 @@ Partial Public Class FormUceni
         TimerPorad.Stop() 'timer pro odpocitavani casu
         ' Stops playback and resets the repeat counters before moving back one word.
         aktualniZaznam -= 1
-        'uloz do kolekce navstivenych slov
-        videlZaznam.Add(aktualniZaznam)
         ' Stepping back from the first word leaves the position at 1.
         If aktualniZaznam = 0 Then aktualniZaznam = 1
+        'uloz do kolekce navstivenych slov
+        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
         ukazPomalu(SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ang"), SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ces"), CInt(poradiJazyk))
 
     End Sub
@@ -620,7 +620,7 @@ Partial Public Class FormUceni
         TimerPorad.Stop() 'timer pro odpocitavani casu
         aktualniZaznam = 1
         'uloz do kolekce navstivenych slov
-        videlZaznam.Add(aktualniZaznam)
+        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
         ukazPomalu(SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ang"), SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ces"), CInt(poradiJazyk))
 
     End Sub
@@ -643,7 +643,7 @@ Partial Public Class FormUceni
         ' Jumping to the last word also shows the end label.
         aktualniZaznam = pocetZaznamu
         'uloz do kolekce navstivenych slov
-        videlZaznam.Add(aktualniZaznam)
+        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
         ukazPomalu(SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ang"), SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("ces"), CInt(poradiJazyk))
         LabelKonec.Visible = True
     End Sub

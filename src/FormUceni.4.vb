@@ -121,9 +121,9 @@ Partial Public Class FormUceni
                         ButtonSpustit.Image = ImageListSpust.Images(0)
                     Else
                         aktualniZaznam = aktualniZaznam + 1
-                        ' Stores the new position; ulozeniSave compares these values with the
-                        ' entries of nahodnaRadaZaznamu.
-                        videlZaznam.Add(aktualniZaznam)
+                        ' Stores the row number of the new position; ulozeniSave compares these
+                        ' values with the entries of nahodnaRadaZaznamu.
+                        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
                         idZvukuAN = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("zvukang")
                         idZvukuCES = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item(zvJazyk)
                         adresar = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("cislekce")
@@ -172,7 +172,7 @@ Partial Public Class FormUceni
                         ButtonSpustit.Image = ImageListSpust.Images(0)
                     Else
                         aktualniZaznam = aktualniZaznam + 1
-                        videlZaznam.Add(aktualniZaznam)
+                        videlZaznam.Add(nahodnaRadaZaznamu(aktualniZaznam))
                         idZvukuAN = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("zvukang")
                         idZvukuCES = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item(zvJazyk)
                         adresar = SetZkouseni.Tables("slovicka").Rows(nahodnaRadaZaznamu(aktualniZaznam) - 1).Item("cislekce")

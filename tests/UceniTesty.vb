@@ -106,20 +106,24 @@ Public Class UceniTesty
 
     <Fact>
     Sub MenuUloziNevideneAPokracovaniOtevreJenJe()
-        Dim uceni = OtevriUceni(0)
-        Dim menu = Formular(Of FormMenu)()
+        Dim menu = OtevriMenu()
+        menu.CheckedListBoxLekce.SetItemChecked(0, True)
+        menu.CheckBoxZamichat.Checked = True
+        Klik(menu.ButtonUcit)
+        Dim uceni = Formular(Of FormUceni)()
+        Dim videno As String = uceni.LabelOtazka.Text
         Klik(uceni.ButtonMenu)
         Assert.True(menu.Visible)
 
-        Assert.Equal({"2", "3"}, Dotaz("SELECT id FROM save ORDER BY id"))
+        Dim nevidene = {"dog", "cat", "horse"}.Where(Function(slovo) slovo <> videno)
+        Assert.Equal(nevidene.Select(Function(slovo) Dotaz("SELECT ID FROM slovicka WHERE ang = '" & slovo & "'")(0)).OrderBy(Function(id) id), Dotaz("SELECT id FROM save ORDER BY id"))
 
         Klik(menu.ButtonPokracovat)
         Dim dalsi = Formular(Of FormUceni)()
-        Assert.Equal("cat", dalsi.LabelOtazka.Text)
+        Dim otazky As New List(Of String) From {dalsi.LabelOtazka.Text}
         Klik(dalsi.ButtonPosledni)
-        Assert.Equal("horse", dalsi.LabelOtazka.Text)
-        Klik(dalsi.ButtonPrvni)
-        Assert.Equal("cat", dalsi.LabelOtazka.Text)
+        otazky.Add(dalsi.LabelOtazka.Text)
+        Assert.Equal(nevidene.OrderBy(Function(slovo) slovo), otazky.OrderBy(Function(slovo) slovo))
         dalsi.Dispose()
         uceni.Dispose()
     End Sub
