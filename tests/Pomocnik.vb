@@ -31,7 +31,7 @@ Module Pomocnik
     ''' </summary>
     Sub Udalost(ByVal prvek As Control, ByVal metoda As String, Optional ByVal e As EventArgs = Nothing)
         If e Is Nothing Then e = EventArgs.Empty
-        Dim m As MethodInfo = GetType(Control).GetMethod(metoda, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim m As MethodInfo = prvek.GetType().GetMethod(metoda, BindingFlags.NonPublic Or BindingFlags.Instance)
         m.Invoke(prvek, New Object() {e})
     End Sub
 

@@ -52,6 +52,9 @@ Public Class UceniTesty
         Dim odpoved As Integer = CInt(FileLen(appPath & "/lekce/001/c0011.tbr") / 16 + 1000)
         Klik(uceni.ComboBoxOtazka)
         Klik(uceni.CheckBoxOtazkaZvuk)
+        uceni.TrackBarMeziSlovicky.Value = 3
+        Udalost(uceni.TrackBarMeziSlovicky, "OnScroll")
+        Assert.Equal(1.5 & " s", uceni.LabelMeziSlovicky.Text)
         Assert.False(uceni.ComboBoxOtazka.Enabled)
 
         ' A muted question keeps its repeats and its timing.
@@ -60,7 +63,7 @@ Public Class UceniTesty
         Tik(uceni.TimerPrehrat)
         Assert.Equal(otazka, uceni.TimerPrehrat.Interval)
         Tik(uceni.TimerPrehrat)
-        Assert.Equal(otazka + 2500, uceni.TimerPrehrat.Interval)
+        Assert.Equal(otazka + 1500, uceni.TimerPrehrat.Interval)
         Tik(uceni.TimerPrehrat)
         Assert.Equal(odpoved, uceni.TimerPrehrat.Interval)
         Assert.False(uceni.TimerPrehrat.Enabled)
@@ -159,6 +162,7 @@ Public Class UceniTesty
         Assert.True(Formular(Of FormSlovnik)().Visible)
         Formular(Of FormSlovnik)().Close()
         Klik(uceni.ButtonHelp)
+        Klik(Formular(Of FormMenu)().ButtonHelp)
         uceni.Dispose()
     End Sub
 
