@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' Shared by the tests: a fresh copy of the sample data, events raised on controls, a pumped
-''' message loop, and message boxes closed as they open.
+''' Shared by the tests: a fresh copy of the sample data, events raised on controls and timers,
+''' and message boxes closed as they open.
 ''' </summary>
 Module Pomocnik
 
@@ -53,18 +53,6 @@ Module Pomocnik
     Sub Mys(ByVal prvek As Control, ByVal tlacitko As MouseButtons)
         Udalost(prvek, "OnMouseDown", New MouseEventArgs(tlacitko, 1, 5, 5, 0))
     End Sub
-
-    ''' <summary>
-    ''' Pumps messages until podminka holds or limit milliseconds pass; returns podminka.
-    ''' </summary>
-    Function Cekej(ByVal podminka As Func(Of Boolean), Optional ByVal limit As Integer = 5000) As Boolean
-        Dim konec As Date = Now.AddMilliseconds(limit)
-        Do Until podminka() OrElse Now > konec
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return podminka()
-    End Function
 
     ''' <summary>
     ''' Runs akce, closing every message box (or input box, answered with odpoved) that it opens;
