@@ -37,12 +37,12 @@ Partial Public Class FormUceni
 
     '---------- nadefinování zvuků ----------
     'normální funkce
-    Private Declare Function PlayWav Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    Private Declare Function PlayWav Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
     ''' <summary>
     ''' The command goes to MCI as text. Any reply is written into lpstrReturnString, which must
     ''' already hold at least uReturnLength characters.
     ''' </summary>
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Long, ByVal hwndCallback As Long) As Long
+    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As IntPtr) As Integer
 
     'MP3 funkce
     Private Declare Function Play Lib "mp3player.dll" Alias "PlayMP3" (ByVal src As String) As Integer

@@ -3,14 +3,14 @@
  * Built as libwinmm.so, which mono loads for "winmm.dll". There is no sound card or
  * microphone here, so:
  *
- *   long PlaySoundA(const char *name, long hmod, long flags)
+ *   int PlaySoundA(const char *name, void *hmod, unsigned int flags)
  *       prints what it would play; returns 1 (TRUE).
- *   long mciSendStringA(const char *cmd, char *ret, long retlen, long hwnd)
+ *   unsigned int mciSendStringA(const char *cmd, char *ret, unsigned int retlen, void *hwnd)
  *       prints each MCI command; returns 0 (no error). It never writes into ret, which
  *       may be a null pointer. "save <alias> <file>" writes a short silent WAV to <file>
  *       (0.5 s, 8-bit unsigned mono 11025 Hz), as if nothing had been recorded.
  *
- * The VB Declares pass these Long arguments as 64-bit values, hence long.
+ * Handles are pointer-sized and flags and lengths 32-bit, as the VB Declares pass them.
  */
 #include <stdio.h>
 #include <stdlib.h>
@@ -18,7 +18,7 @@
 #include <strings.h>
 #include <ctype.h>
 
-long PlaySoundA(const char *name, long hmod, long flags)
+int PlaySoundA(const char *name, void *hmod, unsigned int flags)
 {
     printf("winmm stand-in: PlaySound %s\n", name ? name : "(nothing)");
     fflush(stdout);
@@ -87,7 +87,7 @@ static int write_silence(const char *path)
     return fclose(f) == 0 && ok;
 }
 
-long mciSendStringA(const char *cmd, char *ret, long retlen, long hwnd)
+unsigned int mciSendStringA(const char *cmd, char *ret, unsigned int retlen, void *hwnd)
 {
     char word[16];
     int alias_end = 0;
