@@ -19,7 +19,7 @@ Public Class FormSlovnik
             SelSlovickaFilter.CommandTimeout = 30
             SelLekce.CommandTimeout = 30
             ' The connection is opened once so that both Fill calls run on it. It is closed again
-            ' on success and on any error, and the error is not reported.
+            ' on success and on any error; an error is shown and the dictionary is not opened.
             Me.Connection.Open()
             ' Only the select command is replaced. Update still uses the designer's insert, update
             ' and delete commands, which cover every slovicka column.
@@ -32,6 +32,9 @@ Public Class FormSlovnik
             Me.Connection.Close()
         Catch Ex As Exception
             Me.Connection.Close()
+            MsgBox(Ex.Message)
+            Me.Dispose()
+            Exit Sub
         End Try
 
         Dim DVSData As New System.Data.DataView()

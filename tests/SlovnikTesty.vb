@@ -35,6 +35,15 @@ Public Class SlovnikTesty
     End Sub
 
     <Fact>
+    Sub ChybuDatabazeUkazeASlovnikNeotevre()
+        Dim menu = OtevriMenu()
+        IO.File.Delete(appPath & "/DoUcha.mdb")
+        Assert.Equal(1, ZavriZpravy(Sub() Klik(menu.ButtonSlovnik)))
+        Assert.True(Formular(Of FormSlovnik)().IsDisposed)
+        menu.Dispose()
+    End Sub
+
+    <Fact>
     Sub PridaneAUpraveneSlovickoSeZapiseDoDatabaze()
         Dim slovnik = OtevriSlovnik()
         Klik(slovnik.ButtonPridej)
