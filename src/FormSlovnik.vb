@@ -92,9 +92,11 @@ Public Class FormSlovnik
         Dim ZadejHledanySring As String
         ZadejHledanySring = InputBox("Vlož hledané slovíčko nebo jeho část.", "www.vydavatel.example")
         ' Doubling quotes keeps the text inside the filter literal. For example, it's becomes
-        ' 'it''s'. A cancelled box gives an empty string, and '%%' then matches every row whose
-        ' value is not null.
+        ' 'it''s'. Wildcards and brackets are put in brackets, so d*[ is looked for as typed. A
+        ' cancelled box gives an empty string, and '%%' then matches every row whose value is
+        ' not null.
         ZadejHledanySring = ZadejHledanySring.Replace("'", "''")
+        ZadejHledanySring = System.Text.RegularExpressions.Regex.Replace(ZadejHledanySring, "[\[\]*%]", "[$0]")
         Dim DVSData As New System.Data.DataView()
         With DVSData
             .Table = DSSlovicka.Tables("slovicka")

@@ -31,6 +31,9 @@ Public Class SlovnikTesty
         ' "d" is in dog and red, and in modrá, jedna and dva.
         Assert.Equal(1, ZavriZpravy(Sub() Klik(slovnik.ButtonHledej), "d"))
         Assert.Equal({"blue", "dog", "one", "red", "two"}, Radky(slovnik, "ang"))
+        ' Wildcards and brackets are looked for as the characters typed.
+        ZavriZpravy(Sub() Klik(slovnik.ButtonHledej), "d*[")
+        Assert.Empty(Radky(slovnik, "ang"))
         slovnik.Dispose()
     End Sub
 
