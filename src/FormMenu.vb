@@ -87,7 +87,7 @@ Public Class FormMenu
     End Sub
 
     Private Sub ButtonHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.Click
-        Process.Start("winhlp32.exe", " -i  " & 10 & " " & appPath & "\help.hlp")
+        Process.Start("winhlp32.exe", " -i  " & 10 & " """ & appPath & "\help.hlp""").Dispose()
     End Sub
 
     ''' <summary>

@@ -193,11 +193,11 @@ Public Class FormSlovnik
         Dim hlpContextID As Integer
 
         hlpContextID = 60
-        ' With appPath C:\App this gives " -i  60 C:\App\help.hlp". Context id 60 selects this
-        ' window's help topic.
-        hlpFile = " -i  " & hlpContextID & " " & appPath & "\help.hlp"
-        proc = New Process()
-        Process.Start("winhlp32.exe", hlpFile)
+        ' With appPath C:\My App this gives " -i  60 "C:\My App\help.hlp"". Context id 60 selects
+        ' this window's help topic. The viewer's process handle is released at once.
+        hlpFile = " -i  " & hlpContextID & " """ & appPath & "\help.hlp"""
+        proc = Process.Start("winhlp32.exe", hlpFile)
+        proc.Dispose()
     End Sub
     Private Sub ButtonHelp_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonHelp.MouseEnter
         Me.ButtonHelp.SizeMode = PictureBoxSizeMode.StretchImage

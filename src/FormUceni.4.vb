@@ -457,7 +457,7 @@ Partial Public Class FormUceni
 
     Private Sub ButtonHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.Click
         Dim hlpContextID As Integer = 20
-        Process.Start("winhlp32.exe", " -i  " & hlpContextID & " " & appPath & "\help.hlp")
+        Process.Start("winhlp32.exe", " -i  " & hlpContextID & " """ & appPath & "\help.hlp""").Dispose()
     End Sub
 
     Private Sub ButtonHelp_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHelp.MouseEnter
