@@ -78,11 +78,13 @@ Public Class VypalCD
     Public Function setCilovySoubor(ByVal soubor As String) As Boolean
         ' File.Exists is False for a directory, so an existing folder is accepted. The value is
         ' later used as the folder the track is written into. If a file of that name exists, the
-        ' user is told and the previous target stays unchanged.
+        ' user is told, the previous target stays unchanged and the result is False.
         If System.IO.File.Exists(soubor) Then
             MsgBox("V tomto adresáři se již nachízí soubor: " & soubor & ". To neni přípustné. Proto soubor nebude vytvořen.", MsgBoxStyle.Critical, "www.vyrobce.example")
+            Return False
         Else
             m_cilovySoubor = soubor
+            Return True
         End If
     End Function
     Private Function getTitulekCd(ByVal adr As String)
