@@ -348,6 +348,7 @@ Public Class VypalCD
         If krok = 0 Then krok = 1
         Dim temp As Integer
         Dim nazev As String
+        Dim nastavenaMezera As Double = m_mezeraMeziSlovicky
         temp = 0
         For i = 0 To table.Rows.Count - 1
             If i Mod krok = 0 Then
@@ -359,12 +360,12 @@ Public Class VypalCD
                 zretezitSoubory(disk & ":\smazfdsl\" & adr & "\" & table.Rows(i)(0) & ".wav", disk & ":\smazfdsl\" & temp & ".wav")
                 If j <> m_opakovatAng Then
                     ' The gap between repeats is forced to 1, and after each repeat the field is
-                    ' set to 3. The MezeraMeziSlovicky setting is therefore ignored here, and it
-                    ' reads 3 afterwards whenever m_opakovatAng is at least 1.
+                    ' set back to the configured gap. The MezeraMeziSlovicky setting is therefore
+                    ' ignored here, but kept for later tracks.
                     m_mezeraMeziSlovicky = 1 'zmena
                     VlozMezeraMeziSlovicky(temp)
                 End If
-                m_mezeraMeziSlovicky = 3
+                m_mezeraMeziSlovicky = nastavenaMezera
             Next
             VlozMezeraMeziDvojiciSlovicek(temp)
             RaiseEvent eventAktualniZvuk(i + 1, table.Rows.Count * 2)
