@@ -174,11 +174,13 @@ Public Class VypalCD
         ' konec.wav is appended to the last chunk, so it ends the track.
         zretezitSoubory(appPath & "/lekce/000/" & "konec.wav", disk & ":\smazfdsl\" & temp & ".wav")
         nazev = table.TableName
-        ' Only ?, /, \ and the double quote become spaces before the name is used as a file name.
+        ' ?, /, \, the double quote, :, *, |, < and > become spaces before the name is used as a
+        ' file name.
         nazev = nazev.Replace("?", " ")
         nazev = nazev.Replace("/", " ")
         nazev = nazev.Replace("\", " ")
         nazev = nazev.Replace("""", " ")
+        nazev = nazev.Replace(":", " ").Replace("*", " ").Replace("|", " ").Replace("<", " ").Replace(">", " ")
         If formatSouboruMP3 = True Then
             Dim k As Integer
             ' In MP3 mode the merged WAV goes to the drive root, named after the first three
@@ -250,6 +252,7 @@ Public Class VypalCD
         nazev = nazev.Replace("/", " ")
         nazev = nazev.Replace("\", " ")
         nazev = nazev.Replace("""", " ")
+        nazev = nazev.Replace(":", " ").Replace("*", " ").Replace("|", " ").Replace("<", " ").Replace(">", " ")
         If formatSouboruMP3 = True Then
             Dim k As Integer
             If System.IO.File.Exists(disk & ":\" & nazev.Substring(0, 3) & ".wav") Then System.IO.File.Delete(disk & ":\" & nazev.Substring(0, 3) & ".wav")
@@ -317,6 +320,7 @@ Public Class VypalCD
         nazev = nazev.Replace("/", " ")
         nazev = nazev.Replace("\", " ")
         nazev = nazev.Replace("""", " ")
+        nazev = nazev.Replace(":", " ").Replace("*", " ").Replace("|", " ").Replace("<", " ").Replace(">", " ")
         If formatSouboruMP3 = True Then
             Dim i As Integer
             If System.IO.File.Exists(disk & ":\" & nazev.Substring(0, 3) & ".wav") Then System.IO.File.Delete(disk & ":\" & nazev.Substring(0, 3) & ".wav")
@@ -376,6 +380,7 @@ Public Class VypalCD
         nazev = nazev.Replace("/", " ")
         nazev = nazev.Replace("\", " ")
         nazev = nazev.Replace("""", " ")
+        nazev = nazev.Replace(":", " ").Replace("*", " ").Replace("|", " ").Replace("<", " ").Replace(">", " ")
         If formatSouboruMP3 = True Then
             Dim i As Integer
             If System.IO.File.Exists(disk & ":\" & nazev.Substring(0, 3) & ".wav") Then System.IO.File.Delete(disk & ":\" & nazev.Substring(0, 3) & ".wav")
