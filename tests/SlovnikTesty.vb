@@ -42,7 +42,11 @@ Public Class SlovnikTesty
         Dim menu = OtevriMenu()
         IO.File.Delete(appPath & "/DoUcha.mdb")
         Assert.Equal(1, ZavriZpravy(Sub() Klik(menu.ButtonSlovnik)))
-        Assert.True(Formular(Of FormSlovnik)().IsDisposed)
+        Dim slovnik = Formular(Of FormSlovnik)()
+        Assert.True(slovnik.IsDisposed)
+        ' Mono lists a form disposed while it loads as open again. Disposing it once more takes it
+        ' off the list, so that a later Application.Exit does not close it on the missing table.
+        slovnik.Dispose()
         menu.Dispose()
     End Sub
 
