@@ -244,13 +244,13 @@ Partial Public Class FormUceni
 
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            ' a counts left clicks on the question label only. Example: a = 0 gives 18, 24, 12, 18
-            ' pt on successive clicks.
-            a = 1 + a
+            ' kliknutiOtazka counts left clicks on the question label only. Example: 0 gives 18,
+            ' 24, 12, 18 pt on successive clicks.
+            kliknutiOtazka = 1 + kliknutiOtazka
 
             ' Both labels always get the same font object, so question and answer keep one size
             ' and style.
-            Select Case a Mod 3
+            Select Case kliknutiOtazka Mod 3
                 Case 0
                     mojeFont = New Font("Times New Roman", 12, FontStyle.Bold Or FontStyle.Italic)
                     LabelOdpoved.Font = mojeFont
@@ -266,38 +266,38 @@ Partial Public Class FormUceni
             End Select
         End If
 
-        ' A right click keeps the current size and flips italic on or off. c remembers which style
-        ' was set last.
+        ' A right click keeps the current size and flips italic on or off. kurzivaOtazka
+        ' remembers which style was set last.
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            Select Case a Mod 3
+            Select Case kliknutiOtazka Mod 3
                 Case 0
-                    If c = False Then
+                    If kurzivaOtazka = False Then
                         mojeFont = New Font("Times New Roman", 12, FontStyle.Bold Or FontStyle.Italic)
-                        c = True
+                        kurzivaOtazka = True
                     Else
                         mojeFont = New Font("Times New Roman", 12, FontStyle.Bold)
-                        c = False
+                        kurzivaOtazka = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont
                 Case 1
-                    If c = False Then
+                    If kurzivaOtazka = False Then
                         mojeFont = New Font("Times New Roman", 18, FontStyle.Bold Or FontStyle.Italic)
-                        c = True
+                        kurzivaOtazka = True
                     Else
                         mojeFont = New Font("Times New Roman", 18, FontStyle.Bold)
-                        c = False
+                        kurzivaOtazka = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont
                 Case 2
-                    If c = False Then
+                    If kurzivaOtazka = False Then
                         mojeFont = New Font("Times New Roman", 24, FontStyle.Bold Or FontStyle.Italic)
-                        c = True
+                        kurzivaOtazka = True
                     Else
                         mojeFont = New Font("Times New Roman", 24, FontStyle.Bold)
-                        c = False
+                        kurzivaOtazka = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont
@@ -310,12 +310,12 @@ Partial Public Class FormUceni
         Dim mojeFont As Font
 
 
-        ' b counts left clicks on the answer label separately from a, so the next size depends on
-        ' which label was clicked.
+        ' kliknutiOdpoved counts left clicks on the answer label separately from kliknutiOtazka,
+        ' so the next size depends on which label was clicked.
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            b = 1 + b
+            kliknutiOdpoved = 1 + kliknutiOdpoved
 
-            Select Case b Mod 3
+            Select Case kliknutiOdpoved Mod 3
                 Case 0
                     mojeFont = New Font("Times New Roman", 12, FontStyle.Bold Or FontStyle.Italic)
                     LabelOdpoved.Font = mojeFont
@@ -333,36 +333,36 @@ Partial Public Class FormUceni
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            ' d plays the same italic-toggle role for the answer label as c does for the question
-            ' label.
-            Select Case b Mod 3
+            ' kurzivaOdpoved plays the same italic-toggle role for the answer label as
+            ' kurzivaOtazka does for the question label.
+            Select Case kliknutiOdpoved Mod 3
                 Case 0
-                    If d = False Then
+                    If kurzivaOdpoved = False Then
                         mojeFont = New Font("Times New Roman", 12, FontStyle.Bold Or FontStyle.Italic)
-                        d = True
+                        kurzivaOdpoved = True
                     Else
                         mojeFont = New Font("Times New Roman", 12, FontStyle.Bold)
-                        d = False
+                        kurzivaOdpoved = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont
                 Case 1
-                    If d = False Then
+                    If kurzivaOdpoved = False Then
                         mojeFont = New Font("Times New Roman", 18, FontStyle.Bold Or FontStyle.Italic)
-                        d = True
+                        kurzivaOdpoved = True
                     Else
                         mojeFont = New Font("Times New Roman", 18, FontStyle.Bold)
-                        d = False
+                        kurzivaOdpoved = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont
                 Case 2
-                    If d = False Then
+                    If kurzivaOdpoved = False Then
                         mojeFont = New Font("Times New Roman", 24, FontStyle.Bold Or FontStyle.Italic)
-                        d = True
+                        kurzivaOdpoved = True
                     Else
                         mojeFont = New Font("Times New Roman", 24, FontStyle.Bold)
-                        d = False
+                        kurzivaOdpoved = False
                     End If
                     LabelOtazka.Font = mojeFont
                     LabelOdpoved.Font = mojeFont

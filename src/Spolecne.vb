@@ -35,11 +35,11 @@ Public Module Spolecne
     Public meziSlovicky As Double = 2.5
     Public meziDvojici As Double = 2.5
 
-    'pocitadla kliknuti na popisky ve FormUceni
-    Public a As Integer
-    Public b As Integer
-    Public c As Boolean
-    Public d As Boolean
+    'pocitadla kliknuti na popisky ve FormUceni a zda posledni pravy klik nastavil kurzivu
+    Public kliknutiOtazka As Integer
+    Public kliknutiOdpoved As Integer
+    Public kurzivaOtazka As Boolean
+    Public kurzivaOdpoved As Boolean
 
     ''' <summary>
     ''' Adds the numbers 1 to pocet to kolekce in a random order, each once.

@@ -33,7 +33,7 @@ Public Class UceniTesty
         Klik(uceni.CheckBoxOtazkaText)
         Assert.True(uceni.LabelOtazka.Visible)
 
-        a = 0 : c = False
+        kliknutiOtazka = 0 : kurzivaOtazka = False
         Mys(uceni.LabelOtazka, MouseButtons.Left)
         Mys(uceni.LabelOtazka, MouseButtons.Left)
         Assert.Equal(24, uceni.LabelOdpoved.Font.Size)
