@@ -250,10 +250,9 @@ Partial Public Class FormUceni
 
 #Region "Checkboxy"
     ''' <summary>
-    ''' This handles Click, and the state comes from vypnoutOtazku; image 0 shows muted and image 2
-    ''' sound on.
+    ''' The state comes from vypnoutOtazku; image 0 shows muted and image 2 sound on.
     ''' </summary>
-    Private Sub CheckBoxOtazkaZvuk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaZvuk.Click
+    Private Sub CheckBoxOtazkaZvuk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaZvuk.Click
         If Not (vypnoutOtazku) Then
             ComboBoxOtazka.Enabled = False
             vypnoutOtazku = True
@@ -267,7 +266,7 @@ Partial Public Class FormUceni
         End If
     End Sub
 
-    Private Sub CheckBoxOdpovedZvuk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedZvuk.Click
+    Private Sub CheckBoxOdpovedZvuk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedZvuk.Click
         If Not (vypnoutOdpoved) Then
             ComboBoxOdpoved.Enabled = False
             vypnoutOdpoved = True

@@ -200,7 +200,7 @@ Partial Public Class FormUceni
     End Sub
 
     'udalost pro zapinani vypinani textu na otazce
-    Private Sub CheckBoxOtazkaText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaText.Click
+    Private Sub CheckBoxOtazkaText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOtazkaText.Click
 
         ' Each click toggles the visibility of the question text. Image 0 marks hidden text and
         ' image 2 marks shown text.
@@ -220,7 +220,7 @@ Partial Public Class FormUceni
     End Sub
 
     'udalost pro zapinani vypinani textu na odpovedi
-    Private Sub CheckBoxOdpovedText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedText.Click
+    Private Sub CheckBoxOdpovedText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxOdpovedText.Click
 
         ' Same toggle as for the question, applied to the answer text.
         If vypnoutOdpovedText = True Then
@@ -239,7 +239,7 @@ Partial Public Class FormUceni
     End Sub
 
     'udalost pro zmenu velikosti a fontu pisma na otazce
-    Private Sub LabelOtazka_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelOtazka.MouseDown
+    Private Sub LabelOtazka_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelOtazka.MouseDown
         Dim mojeFont As Font
 
 
@@ -306,7 +306,7 @@ Partial Public Class FormUceni
 
     End Sub
 
-    Private Sub labelodpoved_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelOdpoved.MouseDown
+    Private Sub LabelOdpoved_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LabelOdpoved.MouseDown
         Dim mojeFont As Font
 
 
@@ -496,7 +496,7 @@ Partial Public Class FormUceni
     End Sub
 
     'udalost pro napocitani kolikrat je otazka zopakovana
-    Private Sub ComboBoxOtazka_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOtazka.Click
+    Private Sub ComboBoxOtazka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOtazka.Click
 
         ' Repeat count cycles 1 → 2 → 3 → 1. Any other value is reset to 1. Images 0, 2 and 4 show
         ' 1, 2 and 3 repeats.
@@ -523,7 +523,7 @@ Partial Public Class FormUceni
     End Sub
 
     'udalost pro napocitani kolikrat je odpoved zopakovana
-    Private Sub ComboBoxOdpoved_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOdpoved.Click
+    Private Sub ComboBoxOdpoved_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxOdpoved.Click
 
         ' Same 1 → 2 → 3 → 1 cycle for the answer repeats.
         Select Case kolikOdpoved
