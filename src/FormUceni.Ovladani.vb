@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Imports System.IO
-Imports System.Media.SoundPlayer
 Partial Public Class FormUceni
     Inherits System.Windows.Forms.Form
 

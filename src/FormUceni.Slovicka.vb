@@ -180,15 +180,6 @@ Partial Public Class FormUceni
     Private Sub ukazPomalu(ByVal ang As String, ByVal ces As String, ByVal ac As Integer)
         'pokud se zadalo ces-ang hodnota ac je 0 a vice, jinak je definovana v appodpovedat
 
-        Dim textZobrOtazka As String = ang
-        Dim kolekcePismena As New Collection
-        Dim znak As Boolean = True
-        Dim kolekceZnak As Collection
-        Dim poradovecislo As Integer = -1
-
-
-        kolekceZnak = New Collection
-
         ' ac is -1 only when poradiJazyk is True. Any other value shows Czech as the question.
         If ac = -1 Then '.poradiJazyk=TRUE ang-ces
             LabelOtazka.Text = ang

@@ -31,9 +31,6 @@ Partial Public Class FormUceni
     Dim vypnoutOdpovedText As Boolean
     Dim bezi As Boolean
     Dim nahravaZvukUzivatel As Boolean 'abych věděla, zda se to nahrálo už dříve
-    Dim typ As Type 'potřebuju to ke zjištění typu
-    Dim komDBNullAng As String
-    Dim komDBNullCes As String
 
     '---------- nadefinování zvuků ----------
     'normální funkce

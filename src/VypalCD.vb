@@ -9,7 +9,6 @@ Public Class VypalCD
     Private m_opakovatAng As Integer = 1, m_opakovatCes As Integer = 1
     Private m_mezeraMeziSlovicky As Double = 1, m_mezeraMeziDvojiciSlovicek As Double = 2
     Private disk As String
-    Private prerusitTvorbuCD As Boolean = False
     Public Event eventAktualniZvuk(ByVal aktualniCislo As Integer, ByVal celkovyPocet As Integer)
 
     ''' <summary>
