@@ -404,17 +404,17 @@ Partial Public Class FormUceni
     ''' </summary>
     Private Sub ButtonPrvni_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrvni.MouseEnter
         ButtonPrvni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPrvni.Image = ImageListPosledni.Images(1)
+        ButtonPrvni.Image = ImageListPrvni.Images(1)
     End Sub
 
     Private Sub ButtonPrvni_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrvni.MouseLeave
         ButtonPrvni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPrvni.Image = ImageListPosledni.Images(0)
+        ButtonPrvni.Image = ImageListPrvni.Images(0)
     End Sub
 
     Private Sub ButtonPrvni_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonPrvni.MouseDown
         ButtonPrvni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPrvni.Image = ImageListPosledni.Images(2)
+        ButtonPrvni.Image = ImageListPrvni.Images(2)
     End Sub
     Private Sub ButtonZpet_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonZpet.MouseDown
         ButtonZpet.SizeMode = PictureBoxSizeMode.StretchImage
@@ -499,15 +499,15 @@ Partial Public Class FormUceni
 
     Private Sub ButtonPosledni_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPosledni.MouseEnter
         ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPosledni.Image = ImageListPrvni.Images(1)
+        ButtonPosledni.Image = ImageListPosledni.Images(1)
     End Sub
     Private Sub ButtonPosledni_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPosledni.MouseLeave
         ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPosledni.Image = ImageListPrvni.Images(0)
+        ButtonPosledni.Image = ImageListPosledni.Images(0)
     End Sub
     Private Sub ButtonPosledni_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonPosledni.MouseDown
         ButtonPosledni.SizeMode = PictureBoxSizeMode.StretchImage
-        ButtonPosledni.Image = ImageListPrvni.Images(2)
+        ButtonPosledni.Image = ImageListPosledni.Images(2)
     End Sub
 
     Private Sub ButtonPrehrat_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrehrat.MouseEnter
