@@ -89,21 +89,21 @@ Public Class FormSlovnik
     End Sub
 
     Private Sub ButtonHledej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHledej.Click
-        Dim ZadejHledanySring As String
-        ZadejHledanySring = InputBox("Vlož hledané slovíčko nebo jeho část.", "www.vydavatel.example")
+        Dim ZadejHledanyString As String
+        ZadejHledanyString = InputBox("Vlož hledané slovíčko nebo jeho část.", "www.vydavatel.example")
         ' Doubling quotes keeps the text inside the filter literal. For example, it's becomes
         ' 'it''s'. Wildcards and brackets are put in brackets, so d*[ is looked for as typed. A
         ' cancelled box gives an empty string, and '%%' then matches every row whose value is
         ' not null.
-        ZadejHledanySring = ZadejHledanySring.Replace("'", "''")
-        ZadejHledanySring = System.Text.RegularExpressions.Regex.Replace(ZadejHledanySring, "[\[\]*%]", "[$0]")
+        ZadejHledanyString = ZadejHledanyString.Replace("'", "''")
+        ZadejHledanyString = System.Text.RegularExpressions.Regex.Replace(ZadejHledanyString, "[\[\]*%]", "[$0]")
         Dim DVSData As New System.Data.DataView()
         With DVSData
             .Table = DSSlovicka.Tables("slovicka")
             .AllowDelete = False
             .AllowEdit = False
             .AllowNew = False
-            .RowFilter = "ang Like '%" + ZadejHledanySring + "%' or " + jazyk + " Like '%" + ZadejHledanySring + "%'"
+            .RowFilter = "ang Like '%" + ZadejHledanyString + "%' or " + jazyk + " Like '%" + ZadejHledanyString + "%'"
             .Sort = "ang ASC"
         End With
         Me.DataGrid.DataSource = DVSData

@@ -15,7 +15,7 @@ Public Class VypalCD
     ''' Paths are passed as ANSI strings, so characters outside the system code page cannot reach
     ''' the library.
     ''' </summary>
-    Private Declare Ansi Function Convert Lib "mp3player.dll" Alias "ConvertMP3ToWAV" (ByVal srt As String, ByVal dsc As String) As Integer
+    Private Declare Ansi Function Convert Lib "mp3player.dll" Alias "ConvertMP3ToWAV" (ByVal src As String, ByVal dsc As String) As Integer
     Private Declare Ansi Function concatenate Lib "mp3player.dll" Alias "ConcatenateWAVFiles" (ByVal src As String, ByVal dsc As String) As Integer
 
 
